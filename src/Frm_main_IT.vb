@@ -2,7 +2,6 @@ Imports Microsoft.Win32
 Imports Microsoft.Win32.Registry
 Imports Microsoft.Win32.RegistryKey
 Imports System.Diagnostics.Process
-Imports System.Diagnostics.ProcessStartInfo
 Imports System.IO
 Public Class Frm_main_IT
     ''' <summary>
@@ -130,9 +129,7 @@ Public Class Frm_main_IT
                         End If
                 End Select
             End If
-            ' Registry value names are case-insensitive, so EnableSuperFetch here and
-            ' EnableSuperfetch below name the same value.
-            If My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Control\Session Manager\Memory Management\PrefetchParameters", "EnableSuperFetch", Nothing) Is Nothing Then
+            If My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Control\Session Manager\Memory Management\PrefetchParameters", "EnableSuperfetch", Nothing) Is Nothing Then
                 If MsgBox("La chiave di registro ""EnableSuperfetch"" è inesistente. Vuoi crearla?", MsgBoxStyle.YesNo, "TweakPrefetch") = vbYes Then
                     My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Control\Session Manager\Memory Management\PrefetchParameters", "EnableSuperfetch", "3", RegistryValueKind.DWord)
                     Dim sk1 As RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Services\SysMain", True)
@@ -246,7 +243,7 @@ Public Class Frm_main_IT
         End If
         If InStr(My.Computer.Info.OSFullName, "Vista") Or InStr(My.Computer.Info.OSFullName, "Windows 7") Then
 
-            If My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Control\Session Manager\Memory Management\PrefetchParameters", "EnableSuperFetch", Nothing) Is Nothing Then
+            If My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Control\Session Manager\Memory Management\PrefetchParameters", "EnableSuperfetch", Nothing) Is Nothing Then
                 Rad_superfetch0.Checked = False
                 Rad_superfetch1.Checked = False
                 Rad_superfetch2.Checked = False
