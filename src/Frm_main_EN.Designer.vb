@@ -49,7 +49,7 @@ Partial Class Frm_main_EN
         Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OptionsToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
-        Me.MenuStrip1.Size = New System.Drawing.Size(344, 24)
+        Me.MenuStrip1.Size = New System.Drawing.Size(392, 24)
         Me.MenuStrip1.TabIndex = 0
         Me.MenuStrip1.Text = "MenuStrip1"
         '
@@ -89,7 +89,7 @@ Partial Class Frm_main_EN
         Me.Grp_Prefetch.Controls.Add(Me.Rad_prefetch0)
         Me.Grp_Prefetch.Location = New System.Drawing.Point(8, 32)
         Me.Grp_Prefetch.Name = "Grp_Prefetch"
-        Me.Grp_Prefetch.Size = New System.Drawing.Size(160, 136)
+        Me.Grp_Prefetch.Size = New System.Drawing.Size(184, 136)
         Me.Grp_Prefetch.TabIndex = 1
         Me.Grp_Prefetch.TabStop = False
         Me.Grp_Prefetch.Text = "Prefetch"
@@ -141,9 +141,9 @@ Partial Class Frm_main_EN
         Me.Grp_Superfetch.Controls.Add(Me.Rad_superfetch2)
         Me.Grp_Superfetch.Controls.Add(Me.Rad_superfetch1)
         Me.Grp_Superfetch.Controls.Add(Me.Rad_superfetch0)
-        Me.Grp_Superfetch.Location = New System.Drawing.Point(176, 32)
+        Me.Grp_Superfetch.Location = New System.Drawing.Point(200, 32)
         Me.Grp_Superfetch.Name = "Grp_Superfetch"
-        Me.Grp_Superfetch.Size = New System.Drawing.Size(160, 136)
+        Me.Grp_Superfetch.Size = New System.Drawing.Size(184, 136)
         Me.Grp_Superfetch.TabIndex = 2
         Me.Grp_Superfetch.TabStop = False
         Me.Grp_Superfetch.Text = "Superfetch"
@@ -199,7 +199,7 @@ Partial Class Frm_main_EN
         '
         'cmd_apply
         '
-        Me.cmd_apply.Location = New System.Drawing.Point(128, 176)
+        Me.cmd_apply.Location = New System.Drawing.Point(152, 176)
         Me.cmd_apply.Name = "cmd_apply"
         Me.cmd_apply.Size = New System.Drawing.Size(88, 24)
         Me.cmd_apply.TabIndex = 3
@@ -210,7 +210,7 @@ Partial Class Frm_main_EN
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(344, 208)
+        Me.ClientSize = New System.Drawing.Size(392, 208)
         Me.Controls.Add(Me.cmd_apply)
         Me.Controls.Add(Me.Grp_Superfetch)
         Me.Controls.Add(Me.Grp_Prefetch)
