@@ -104,7 +104,8 @@ Public Class MainItalianTests
     Public Sub About_ShowsTheVersion()
         Dim form = Italian()
         Dim texts = Answer(Sub() form.AboutToolStripMenuItem.PerformClick())
-        Assert.Contains("v " & Application.ProductVersion, texts.Single())
+        Dim version = Reflection.CustomAttributeExtensions.GetCustomAttribute(Of Reflection.AssemblyInformationalVersionAttribute)(GetType(TweakPrefetch.Frm_main_IT).Assembly)
+        Assert.Contains("v " & version.InformationalVersion, texts.Single())
     End Sub
 
     <Fact>

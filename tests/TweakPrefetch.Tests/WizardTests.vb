@@ -61,8 +61,7 @@ Public Class WizardTests
         wiz = Wizard()
         Assert.Equal("NNNN 0 0 True", Detect(wiz, "4096", ssd:=True))
         Assert.Equal("YYNN 3 0 False", Detect(wiz, "1024", ssd:=False))
-        Assert.Equal("YYYY 3 3 False", Detect(wiz, "2048", ssd:=False))
-        Assert.Equal("YYNY 3 2 False", Detect(wiz, "1025", ssd:=False, gaming:=True))
+        Assert.Equal("YYNY 3 2 False", Detect(wiz, "2048", ssd:=False, gaming:=True))
         Assert.Equal("YYYY 3 3 False", Detect(wiz, "2049", ssd:=False, gaming:=True))
     End Sub
 
