@@ -341,8 +341,13 @@ Public Class Frm_main_IT
             ' The Prefetch folder is found under the Windows directory named by %windir%. Only its
             ' contents are removed, and the folder itself stays.
             Dim Dir As New DirectoryInfo(Environment.GetEnvironmentVariable("windir") & "\Prefetch")
-            DeleteDirContents(Dir)
-            MsgBox("Cartella Prefetch svuotata!", MsgBoxStyle.OkOnly, "TweakPrefetch")
+            Try
+                DeleteDirContents(Dir)
+                MsgBox("Cartella Prefetch svuotata!", MsgBoxStyle.OkOnly, "TweakPrefetch")
+            Catch ex As Exception
+                ' A file that cannot be deleted ends the walk, and its error is shown instead.
+                MsgBox(ex.Message, MsgBoxStyle.Critical, "TweakPrefetch")
+            End Try
         End If
     End Sub
 
@@ -364,8 +369,7 @@ Public Class Frm_main_IT
                 Rad_prefetch3.Checked = True
             End If
         Else
-            ' This branch writes only when a radio is checked, and sk1 is closed inside each
-            ' branch that writes.
+            ' This branch writes only when a radio is checked, and sk1 is closed in every branch.
             Dim sk1 As RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Control\Session Manager\Memory Management\PrefetchParameters", True)
             If Rad_prefetch0.Checked = True Then
                 sk1.SetValue("EnablePrefetcher", 0)
@@ -378,6 +382,8 @@ Public Class Frm_main_IT
                 sk1.Close()
             ElseIf Rad_prefetch3.Checked = True Then
                 sk1.SetValue("EnablePrefetcher", 3)
+                sk1.Close()
+            Else
                 sk1.Close()
             End If
         End If
@@ -411,7 +417,7 @@ Public Class Frm_main_IT
                 End If
             Else
                 ' Two keys are open here: sk2 for EnableSuperfetch and sk1 for the service. Each
-                ' branch closes both.
+                ' branch closes both, and nothing is written when no radio is checked.
                 Dim sk2 As RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Control\Session Manager\Memory Management\PrefetchParameters", True)
                 If Rad_superfetch0.Checked = True Then
                     sk2.SetValue("EnableSuperfetch", 0)
@@ -432,6 +438,9 @@ Public Class Frm_main_IT
                     sk2.SetValue("EnableSuperfetch", 3)
                     sk2.Close()
                     sk1.SetValue("Start", 2)
+                    sk1.Close()
+                Else
+                    sk2.Close()
                     sk1.Close()
                 End If
             End If
@@ -506,13 +515,14 @@ Public Class Frm_main_IT
             ' StartInfo refers to the same object as pi, so this window style stays set on pi for
             ' later runs.
             p1.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
+            ' Exited is then raised on this window's thread.
+            p1.SynchronizingObject = Me
             p1.Start()
         End If
     End Sub
     ''' <summary>
-    ''' Exited is raised on a thread-pool thread because p1 has no SynchronizingObject, yet this
-    ''' handler changes controls and the cursor directly. It works only because Load sets
-    ''' CheckForIllegalCrossThreadCalls to False.
+    ''' Exited is raised on the window's thread, through p1's SynchronizingObject, so this handler
+    ''' may change controls and the cursor directly.
     ''' </summary>
     Private Sub PITComplete(ByVal sender As Object, ByVal e As EventArgs)
         File.Delete("PIT.bat")

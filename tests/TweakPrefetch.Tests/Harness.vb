@@ -99,11 +99,14 @@ Public MustInherit Class Harness
     Protected Shared Function AnswerUntil(ByVal count As Integer, ByVal ParamArray replies() As Object) As List(Of String)
         Dim texts As New List(Of String)
         Dim deadline As Date = Now.AddSeconds(10)
-        Do Until texts.Count >= count OrElse Now > deadline
-            AnswerOpen(texts, replies)
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
+        Using timer As New Timer With {.Interval = 50}
+            AddHandler timer.Tick, Sub() AnswerOpen(texts, replies)
+            timer.Start()
+            Do Until texts.Count >= count OrElse Now > deadline
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Loop
+        End Using
         Return texts
     End Function
 

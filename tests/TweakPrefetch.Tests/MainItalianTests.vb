@@ -71,6 +71,19 @@ Public Class MainItalianTests
         Assert.Equal("Cartella Prefetch svuotata!", texts(1))
         Assert.Empty(Directory.GetFiles(PrefetchDir, "*", SearchOption.AllDirectories))
         Assert.True(Directory.Exists(deeper))
+
+        ' A file that may not be deleted (immutable, as root runs the tests) stops the walk with a
+        ' message, and the window stays.
+        Dim locked As String = Path.Combine(deeper, "B.EXE-5678.pf")
+        File.WriteAllText(locked, "")
+        Process.Start("chattr", "+i " & locked).WaitForExit()
+        Try
+            texts = Answer(Sub() form.Cmd_reset.PerformClick(), DialogResult.Yes, DialogResult.OK)
+        Finally
+            Process.Start("chattr", "-i " & locked).WaitForExit()
+        End Try
+        Assert.Contains("B.EXE-5678.pf", texts(1))
+        Assert.True(File.Exists(locked) AndAlso form.Visible)
     End Sub
 
     ''' <summary>
@@ -82,14 +95,19 @@ Public Class MainItalianTests
         Directory.CreateDirectory(PrefetchDir)
         File.WriteAllText(Path.Combine(PrefetchDir, "Layout.ini"), "")
         Dim disabled As Boolean
+        Dim elsewhere As Boolean
         AddHandler form.AboutToolStripMenuItem.EnabledChanged,
-            Sub() disabled = disabled Or Not (form.AboutToolStripMenuItem.Enabled Or form.Cmd_apply.Enabled Or form.Rad_prefetch0.Enabled Or form.MenuStrip1.Enabled)
+            Sub()
+                disabled = disabled Or Not (form.AboutToolStripMenuItem.Enabled Or form.Cmd_apply.Enabled Or form.Rad_prefetch0.Enabled Or form.MenuStrip1.Enabled)
+                elsewhere = elsewhere Or form.InvokeRequired
+            End Sub
         Answer(Sub() form.RebuildLayoutiniToolStripMenuItem.PerformClick(), replies)
         Assert.True(disabled)
         Assert.False(File.Exists(Path.Combine(PrefetchDir, "Layout.ini")))
         Assert.Equal("Operazione completata. Si consiglia di riavviare il computer. Riavviare ora?", AnswerUntil(1, DialogResult.No).Single())
         Assert.False(File.Exists("PIT.bat"))
         Assert.True(form.Cmd_apply.Enabled AndAlso form.AboutToolStripMenuItem.Enabled AndAlso form.MenuStrip1.Enabled)
+        Assert.False(elsewhere, "the window was changed from another thread")
         Return File.ReadAllText("batch")
     End Function
 
