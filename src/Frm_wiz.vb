@@ -29,10 +29,10 @@ Public Class Frm_wiz
         ' check.
         If Me.txt_memory.Text = " " Then 'Error check.
             Me.txt_memory.Text = ""
-        ElseIf IsNumeric(Me.txt_memory.Text) = True Then
+        ElseIf IsNumeric(Me.txt_memory.Text) = True AndAlso Math.Abs(CDbl(Me.txt_memory.Text)) <= Integer.MaxValue Then
             If Me.txt_memory.Text >= 0 Then 'Error check: negative values are excluded.
-                ' The implicit conversion rounds fractions, so "2048.6" becomes 2049. MaxLength 9
-                ' caps input at 999999999, which fits in an Integer.
+                ' The implicit conversion rounds fractions, so "2048.6" becomes 2049. A number
+                ' beyond the Integer range, such as "9e9", is handled as non-numeric text.
                 mem = Me.txt_memory.Text
                 Me.txt_memory.Text = mem
             Else
@@ -150,6 +150,8 @@ Public Class Frm_wiz
             End If
             Me.cmd_apply.Enabled = True
             Exit Sub
+        Else
+            DevComponents.DotNetBar.MessageBoxEx.Show("This operating system is not supported.", "TweakPrefetch", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
     End Sub
 

@@ -66,11 +66,17 @@ Public Class WizardTests
     End Sub
 
     <Fact>
-    Public Sub Detect_WithNoMemory_WarnsAndChangesNothing()
+    Public Sub Detect_WithNoMemory_OrOnAnotherSystem_WarnsAndChangesNothing()
         Dim wiz = Wizard()
         Dim result As String = Nothing
         Dim texts = Answer(Sub() result = Detect(wiz, "0", ssd:=True))
         Assert.Equal("Please insert a valid amount of system memory.", texts.Single())
+        Assert.Equal("YYYY -1 -1 False", result)
+        wiz.Dispose()
+        Windows("Microsoft Windows 10 Pro", "10.0.19045")
+        wiz = Wizard()
+        texts = Answer(Sub() result = Detect(wiz, "4096", ssd:=True))
+        Assert.Equal("This operating system is not supported.", texts.Single())
         Assert.Equal("YYYY -1 -1 False", result)
     End Sub
 
