@@ -86,26 +86,27 @@ Public MustInherit Class Harness
     ''' reply (a message box's button; any other dialog is closed). Returns the messages' texts.
     ''' </summary>
     Protected Shared Function Answer(ByVal action As Action, ByVal ParamArray replies() As Object) As List(Of String)
-        Dim texts As New List(Of String)
-        Using timer As New Timer With {.Interval = 50}
-            AddHandler timer.Tick, Sub() AnswerOpen(texts, replies)
-            timer.Start()
-            action()
-        End Using
-        Return texts
+        Return Answering(Sub(texts) action(), replies)
     End Function
 
     ''' <summary>Answers, as Answer does, until there have been so many windows (10 s at most).</summary>
     Protected Shared Function AnswerUntil(ByVal count As Integer, ByVal ParamArray replies() As Object) As List(Of String)
-        Dim texts As New List(Of String)
         Dim deadline As Date = Now.AddSeconds(10)
+        Return Answering(Sub(texts)
+                             Do Until texts.Count >= count OrElse Now > deadline
+                                 Application.DoEvents()
+                                 Threading.Thread.Sleep(20)
+                             Loop
+                         End Sub, replies)
+    End Function
+
+    ''' <summary>Runs the action, given the texts so far, while a timer answers the windows.</summary>
+    Private Shared Function Answering(ByVal action As Action(Of List(Of String)), ByVal replies() As Object) As List(Of String)
+        Dim texts As New List(Of String)
         Using timer As New Timer With {.Interval = 50}
             AddHandler timer.Tick, Sub() AnswerOpen(texts, replies)
             timer.Start()
-            Do Until texts.Count >= count OrElse Now > deadline
-                Application.DoEvents()
-                Threading.Thread.Sleep(20)
-            Loop
+            action(texts)
         End Using
         Return texts
     End Function
