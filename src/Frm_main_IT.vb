@@ -21,14 +21,10 @@ Public Class Frm_main_IT
     ''' </summary>
     Sub DeleteDirContents(ByVal dir As DirectoryInfo)
         'This procedure deletes the directory's contents but not the directory itself.
-        Dim currentpath As FileInfo
-        Dim currentSubDir As DirectoryInfo
-        currentpath = Nothing
-        currentSubDir = Nothing
-        For Each currentpath In dir.GetFiles
-            currentpath.Delete()
+        For Each currentFile As FileInfo In dir.GetFiles
+            currentFile.Delete()
         Next
-        For Each currentSubDir In dir.GetDirectories
+        For Each currentSubDir As DirectoryInfo In dir.GetDirectories
             DeleteDirContents(currentSubDir)
         Next
     End Sub
